@@ -19,6 +19,8 @@ Public Class Main
 
     Private Sub Main_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
+        ' Under Mono a form shown from its own Load stays unmapped unless it is hidden first.
+        Me.Hide()
         Me.Show()
         Me.Visible = True
         Dim App As String = ""
@@ -30,9 +32,9 @@ Public Class Main
 
         Application.DoEvents()
 
-        If System.IO.File.Exists(Application.StartupPath & "\config.xml") = False Then
+        If System.IO.File.Exists(Application.StartupPath & "\Config.xml") = False Then
 
-            New_Install.ShowDialog()
+            New_Installation.ShowDialog()
 
         End If
 
@@ -100,7 +102,7 @@ Public Class Main
 
     Private Function ConnectionExists() As Boolean
         Try
-            Dim objTCPClient As New System.Net.Sockets.TcpClient("www.google.com", 80)
+            Dim objTCPClient As New System.Net.Sockets.TcpClient(System.Configuration.ConfigurationManager.AppSettings("ConnectionTestHost"), 80)
             objTCPClient.Close()
             Return True
         Catch ex As Exception
