@@ -40,10 +40,10 @@ Public Class MainTests
 
             CType(Field(splash, "_DWN"), WebFileDownloader).DownloadFileWithProgress("http://127.0.0.1/GestPlus 2.3.5.exe", target)
 
-            Dim size As Long = New FileInfo(Path.Combine(service.Folder, "GestPlus 2.3.5.exe")).Length
-            Assert.Equal(File.ReadAllBytes(Path.Combine(service.Folder, "GestPlus 2.3.5.exe")), File.ReadAllBytes(target))
-            Assert.Equal(size, splash.ProgressBar1.Maximum)
-            Assert.Equal(size, splash.ProgressBar1.Value)
+            Dim offered() As Byte = File.ReadAllBytes(Path.Combine(service.Folder, "GestPlus 2.3.5.exe"))
+            Assert.Equal(offered, File.ReadAllBytes(target))
+            Assert.Equal(offered.Length, splash.ProgressBar1.Maximum)
+            Assert.Equal(offered.Length, splash.ProgressBar1.Value)
         End Using
     End Sub
 

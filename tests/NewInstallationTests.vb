@@ -1,4 +1,4 @@
-''' <summary>The first-run dialog: licence data, demo mode and registration.</summary>
+''' <summary>The first-run dialog: licence data, a refused licence and demo mode.</summary>
 Public Class NewInstallationTests
     Inherits ProgramFolderTest
 
