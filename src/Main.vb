@@ -149,10 +149,10 @@ Public Class Main
             Dim WebService As New GestServiceClient
             Dim clientes As New List(Of SyreNia.ClsConfigs)
             If System.IO.File.Exists(Application.StartupPath & "\Config.xml") Then
-                Dim reader As New System.IO.StreamReader(Application.StartupPath & "\Config.xml")
-                Dim xs As XmlSerializer = New XmlSerializer(clientes.GetType)
-                clientes = CType(xs.Deserialize(reader), List(Of SyreNia.ClsConfigs))
-                reader.Close()
+                Using reader As New System.IO.StreamReader(Application.StartupPath & "\Config.xml")
+                    Dim xs As XmlSerializer = New XmlSerializer(clientes.GetType)
+                    clientes = CType(xs.Deserialize(reader), List(Of SyreNia.ClsConfigs))
+                End Using
             Else
                 Dim t As New ClsConfigs
                 t.ID_Config = 0
@@ -182,7 +182,7 @@ Public Class Main
                     End If
                     If item.Version <> "" Then
 
-                        If item.Version.Split(".")(2) > Web.Version.Split(".")(2) Then
+                        If CInt(item.Version.Split(".")(2)) > CInt(Web.Version.Split(".")(2)) Then
                             Web = item
                         End If
                     End If
@@ -280,6 +280,7 @@ Public Class Main
             Dim tmpProcess As Process = System.Diagnostics.Process.Start(tmpStartProc)
             tmpProcess.WaitForExit()
             Dim result As Integer = tmpProcess.ExitCode
+            If result <> 0 Then System.IO.File.Delete(tmpStartProc.FileName)
 
 
             info.Text = "A instalar a Atualização da aplicação..."
@@ -298,6 +299,14 @@ Public Class Main
             p.Kill()
         Next
         pp = System.Diagnostics.Process.GetProcessesByName("Gestplus POS")
+        For Each p As Process In pp
+            p.Kill()
+        Next
+        pp = System.Diagnostics.Process.GetProcessesByName("Gestplus")
+        For Each p As Process In pp
+            p.Kill()
+        Next
+        pp = System.Diagnostics.Process.GetProcessesByName("GestplusRest")
         For Each p As Process In pp
             p.Kill()
         Next

@@ -20,15 +20,15 @@ Public Class MainTests
 
     <Fact>
     Public Sub OnlineVersionIsTheHighestTheServiceOffers()
-        Using service As New StandIn("GestPlus 2.3.4.exe", "GestPlus 2.3.5.exe"), splash As New Main()
+        Using service As New StandIn("GestPlus 2.3.9.exe", "GestPlus 2.3.10.exe"), splash As New Main()
             ' No Config.xml: the demo config is sent, and the service answers only a call that sends one.
             Assert.True(CBool(Run(splash, "GetInfoOnline")))
-            Assert.Equal(20305, Field(splash, "WebVersion"))
+            Assert.Equal(20310, Field(splash, "WebVersion"))
 
             WriteConfig()
             Assert.True(CBool(Run(splash, "GetInfoOnline")))
-            Assert.Equal(20305, Field(splash, "WebVersion"))
-            Assert.Equal("http://127.0.0.1/GestPlus 2.3.5.exe", Field(splash, "WebFile"))
+            Assert.Equal(20310, Field(splash, "WebVersion"))
+            Assert.Equal("http://127.0.0.1/GestPlus 2.3.10.exe", Field(splash, "WebFile"))
         End Using
     End Sub
 
@@ -44,6 +44,19 @@ Public Class MainTests
             Assert.Equal(offered, File.ReadAllBytes(target))
             Assert.Equal(offered.Length, splash.ProgressBar1.Maximum)
             Assert.Equal(offered.Length, splash.ProgressBar1.Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FailedInstallLeavesNoLocalVersionBehind()
+        Using service As New StandIn(), splash As New Main()
+            ' An installer that fails: Mono's C# compiler exits 1 on the /verysilent it is run with.
+            File.Copy(Path.Combine(Runtime.InteropServices.RuntimeEnvironment.GetRuntimeDirectory(), "mcs.exe"), Path.Combine(service.Folder, "GestPlus 2.3.6.exe"))
+            AnswerMessageBoxes(splash, Sub() Run(splash, "StartAct"))
+
+            Assert.True(Directory.Exists(Path.Combine(Here, "Versao")))
+            Assert.True(CBool(Run(splash, "GetInfoUser")))
+            Assert.Equal(0, Field(splash, "UserVersion"))
         End Using
     End Sub
 
