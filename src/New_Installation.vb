@@ -60,7 +60,6 @@ Public Class New_Installation
     End Sub
 
     Sub executeQuery(ByVal StrSql As String)
-        Dim modoEncrytaDecrypta As Boolean = False
         Dim SQLLocal As New SqlCommand(StrSql, SQL)
         OpenSQL()
         SQLLocal.ExecuteNonQuery()
