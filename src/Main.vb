@@ -75,9 +75,8 @@ Public Class Main
 
         End Select
 
-        Dim tmpProc As Process
         If System.IO.File.Exists(tmpStartProc.FileName) Then
-            tmpProc = Process.Start(tmpStartProc)
+            Process.Start(tmpStartProc)
         Else
 
             Select Case App.ToUpper
@@ -89,7 +88,7 @@ Public Class Main
 
             End Select
             If System.IO.File.Exists(tmpStartProc.FileName) Then
-                tmpProc = Process.Start(tmpStartProc)
+                Process.Start(tmpStartProc)
             Else
                 MsgBox("Estimado Cliente," & vbNewLine & vbNewLine & "É necessário efetuar os updates antes de iniciar a aplicação.", MsgBoxStyle.Information, "Gestplus")
 
@@ -159,8 +158,7 @@ Public Class Main
                 t.Type = 0
                 t.Descricao = "Demo Gestplus"
                 t.Contribuinte = "0"
-                Dim api As New GestServiceClient
-                If api.Endpoint.Address.ToString = API_GESTPLUS_51_URL_HTTP.ToString Or api.Endpoint.Address.ToString = API_GESTPLUS_51_URL_HTTPS.ToString Then
+                If WebService.Endpoint.Address.ToString = API_GESTPLUS_51_URL_HTTP Or WebService.Endpoint.Address.ToString = API_GESTPLUS_51_URL_HTTPS Then
                     t.ID = 26404
                 Else
                     t.ID = 2
@@ -193,13 +191,11 @@ Public Class Main
                 End Try
             Next
             Dim Version As String = Web.Version.ToUpper
-            Dim Versao As Integer = 0
             Version = Version.Replace("GESTPLUS ", "")
             Version = Version.Replace(".EXE", "")
             Dim tmpver() As String = Version.Split(".")
             Version = tmpver(0).PadLeft(2, "0") & tmpver(1).PadLeft(2, "0") & tmpver(2).PadLeft(2, "0")
-            Versao = CInt(Version)
-            WebVersion = Versao
+            WebVersion = CInt(Version)
             WebFile = Web.DownloadAddress
             Return True
         Catch ex As Exception
@@ -260,8 +256,6 @@ Public Class Main
 
             End If
 
-            Dim urlNoArquivo As New Uri(WebFile)
-
             Dim FiletoDown As String = WebFile.Split("/")(WebFile.Split("/").Length - 1)
             DWN.DownloadFileWithProgress(WebFile, Application.StartupPath & "\Versao\" & FiletoDown)
 
@@ -279,8 +273,7 @@ Public Class Main
             tmpStartProc.CreateNoWindow = True
             Dim tmpProcess As Process = System.Diagnostics.Process.Start(tmpStartProc)
             tmpProcess.WaitForExit()
-            Dim result As Integer = tmpProcess.ExitCode
-            If result <> 0 Then System.IO.File.Delete(tmpStartProc.FileName)
+            If tmpProcess.ExitCode <> 0 Then System.IO.File.Delete(tmpStartProc.FileName)
 
 
             info.Text = "A instalar a Atualização da aplicação..."
