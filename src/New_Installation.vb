@@ -9,7 +9,7 @@ Imports System.IO
 ''' title-bar close button.
 ''' </summary>
 Public Class New_Installation
-    Public SQL As New SQLConnection
+    Public SQL As New SqlConnection
     Private Sub txtvalidar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtvalidar.Click
         Dim lic As String = txtlic.Text.Trim
 
